@@ -1,0 +1,9 @@
+Public Class frmAbout
+
+    Private Sub frmAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        lblVersion.Text = "Version " & Application.ProductVersion
+
+    End Sub
+
+End Class
