@@ -157,7 +157,7 @@ Ende:
         End Select
 
         Select Case Len(sLoc)
-            Case 9
+            Case 10
                 dGLextSub = ((Asc(Mid(sLoc, 9, 1)) - 65) * (30 / 24) / 3600) + (((30 / 24) / 2) / 3600)
         End Select
         sLoc = Nothing
