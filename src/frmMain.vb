@@ -35,8 +35,8 @@ Public Class frmMain
         Using sr As New StreamReader(strFile)
             sCall = sr.ReadLine
             sLocator = sr.ReadLine
-            ' A third line that is not a number under the current culture raises an error that
-            ' jumps to MyError. All of the label setup below is then skipped.
+            ' A third line that is not a number under the current culture raises error 13, which
+            ' jumps to MyError and opens the settings form.
             dOffset = CDbl(sr.ReadLine)
             sr.Close()
         End Using
@@ -97,10 +97,10 @@ MyError:
         Dim lErrCode As Integer
 
         lErrCode = Err.Number
-        ' Error 53 is VB's "file not found". With no beacon.ini yet, the main window is minimized
-        ' and the settings form opens for the call sign. Any other error ends Load silently and
-        ' leaves the labels as the designer set them.
-        If Err.Number = 53 Then
+        ' Error 53 is VB's "file not found" and 13 an offset that is no number. With no usable
+        ' beacon.ini, the main window is minimized and the settings form opens for the call sign.
+        ' Any other error ends Load silently and leaves the labels as the designer set them.
+        If Err.Number = 53 Or Err.Number = 13 Then
             WindowState = FormWindowState.Minimized
             frmSettings.Show()
             frmSettings.txtCall.Focus()
@@ -804,10 +804,9 @@ MyError:
         ' hours the local clock is ahead of UTC. Example: dOffset = 2 subtracts 2 / 24 ≈ 0.0833
         ' days, turning 14:00 local into 12:00 UTC.
         dUTC = dUTC - dOffset / 24
-        ' CStr of a Date uses the current culture's general format. The last eight characters are
-        ' taken as the time, which assumes the string ends in a 24-hour "HH:mm:ss", as the CDate
-        ' in modBeacon needs.
-        sUTC = CStr(System.DateTime.FromOADate(dUTC))
+        ' The time is written with the "HH:mm:ss" pattern in sUTC, in the invariant culture, so it
+        ' is a 24-hour time under every culture, as the CDate in modBeacon needs.
+        sUTC = System.DateTime.FromOADate(dUTC).ToString(sUTC, Globalization.CultureInfo.InvariantCulture)
         lblUTC.Text = Mid(sUTC, Len(sUTC) - 7, 8)
 
         ' cbStop freezes the map and station, but the clock above still updates on every 1000 ms

@@ -26,11 +26,10 @@ Public Class frmSettings
         ' plain drive path for the ini file.
         sFile = Mid(sPath & "\beacon.ini", 7, Len(sPath & "\beacon.ini") - 6)       'Pfad anpassen
 
+        ' A non-numeric offset raises here and jumps to Ende before any setting is taken.
+        dOffset = txtOffset.Text
         sCall = txtCall.Text
         sLocator = txtLocator.Text
-        ' A non-numeric offset raises here and jumps to Ende before the file is written. sCall and
-        ' sLocator are already updated in memory by then, and the form stays open.
-        dOffset = txtOffset.Text
 
         ' The line order is the file layout: call, locator, offset. Any existing file is
         ' overwritten.
@@ -41,6 +40,7 @@ Public Class frmSettings
             sw.Close()
         End Using
 
+Anzeigen:
         ' Without a call, the Windows user name is shown instead. The distance and direction
         ' labels appear only when both call and locator are set.
         If sCall = "" And sLocator = "" Then
@@ -90,6 +90,10 @@ Public Class frmSettings
         frmMain.WindowState = FormWindowState.Normal
         Exit Sub
 Ende:
+        ' An offset that is no number keeps the form open for a new entry. A beacon.ini that cannot
+        ' be written leaves the settings in use until the program ends.
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        If IsNumeric(txtOffset.Text) Then Resume Anzeigen
 
     End Sub
 

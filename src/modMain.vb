@@ -159,6 +159,8 @@ Ende:
         Select Case Len(sLoc)
             Case 10
                 dGLextSub = ((Asc(Mid(sLoc, 9, 1)) - 65) * (30 / 24) / 3600) + (((30 / 24) / 2) / 3600)
+            Case Is > 10
+                dGLextSub = ((Asc(Mid(sLoc, 9, 1)) - 65) * (30 / 24) / 3600)
         End Select
         sLoc = Nothing
 
@@ -253,7 +255,7 @@ Ende:
 
         Dim sDBL As String
 
-        sDBL = Format(ZahlDbl, "0.0000000000")
+        sDBL = Replace(Format(ZahlDbl, "0.0000000000"), Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator, ",")
 
         If InStr(sDBL, ",") = 0 Then
             Dbl2Int = sDBL

@@ -2,8 +2,11 @@
 Public Class JobTests
     Implements IDisposable
 
+    Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
     Public Sub Dispose() Implements IDisposable.Dispose
         File.Delete(IniFile)
+        Threading.Thread.CurrentThread.CurrentCulture = culture
     End Sub
 
     <Fact>
@@ -80,6 +83,8 @@ Public Class JobTests
 
     <Fact>
     Public Sub StopKeepsSlotButClockRuns()
+        ' A culture with a 12-hour clock still gets a 24-hour UTC.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Dim f = StartMain("dl1abc", "JO31", "2")
         f.cbStop.Checked = True
         f.lblRaster.Text = "x"
@@ -112,14 +117,28 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub SettingsRefuseOffsetThatIsNoNumber()
+    Public Sub SettingsReportBadOffsetAndUnwritableIni()
         Dim f = StartMain("old", "AA00", "0")
         f.PropertiesToolStripMenuItem.PerformClick()
         Dim s = Forms.frmSettings
+        s.txtCall.Text = "new"
         s.txtOffset.Text = "one"
-        s.btOK.PerformClick()
+        Assert.NotNull(Answered(Sub() s.btOK.PerformClick()))
         Assert.Equal({"old", "AA00", "0"}, File.ReadAllLines(IniFile))
+        Assert.Equal("old", sCall)
         Assert.True(s.Visible)
+        ' A beacon.ini that cannot be written: the settings still take effect.
+        File.Delete(IniFile)
+        Directory.CreateDirectory(IniFile)
+        Try
+            s.txtOffset.Text = "1"
+            Assert.NotNull(Answered(Sub() s.btOK.PerformClick()))
+            Assert.False(s.Visible)
+            Assert.True(f.Visible)
+            Assert.Equal("new  in  AA00", f.lblLicensed.Text)
+        Finally
+            Directory.Delete(IniFile)
+        End Try
     End Sub
 
     <Theory>
@@ -145,9 +164,12 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub StartWithoutIniOpensSettings()
+    Public Sub StartWithoutUsableIniOpensSettings()
         StartMain()
         Assert.True(Forms.frmSettings.Visible)
+        StartMain("dl1abc", "JO31", "one")
+        Assert.True(Forms.frmSettings.Visible)
+        Assert.Equal("dl1abc", Forms.frmSettings.txtCall.Text)
     End Sub
 
     <Fact>

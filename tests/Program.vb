@@ -36,6 +36,25 @@ Friend Module Program
         target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Sub
 
+    ''' <summary>
+    ''' Runs an action that shows a message box, closes the box and returns its caption, or Nothing
+    ''' when no box was shown.
+    ''' </summary>
+    Friend Function Answered(action As Action) As String
+        Dim caption As String = Nothing
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
+                                       caption = box.Text
+                                       box.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            action()
+        End Using
+        Return caption
+    End Function
+
     ''' <summary>The calls of the visible map labels; each of the eighteen is named "lbl" and its call.</summary>
     Friend Function Shown(f As frmMain) As String()
         Return Stations(f).Where(Function(l) l.Visible).Select(Function(l) l.Text).ToArray()
