@@ -181,18 +181,8 @@ Ende:
     ''' </summary>
     Public Function EntfernungB(ByVal eLaenge As Double, ByVal eBreite As Double, ByVal fLaenge As Double, ByVal fBreite As Double) As Double
         Dim erg As Double
-        Dim v1 As Double
-        Dim v2 As Double
-        Dim v3 As Double
-        Dim v4 As Double
 
-        v1 = eLaenge
-        v2 = eBreite
-
-        v4 = fLaenge
-        v3 = fBreite
-
-        erg = Math.Sin(v2 * PI / 180) * Math.Sin(v3 * PI / 180) + Math.Cos(v2 * PI / 180) * Math.Cos(v3 * PI / 180) * Math.Cos((v4 - v1) * PI / 180)
+        erg = Math.Sin(eBreite * PI / 180) * Math.Sin(fBreite * PI / 180) + Math.Cos(eBreite * PI / 180) * Math.Cos(fBreite * PI / 180) * Math.Cos((fLaenge - eLaenge) * PI / 180)
         EntfernungB = Math.Acos(erg)
     End Function
 
@@ -204,24 +194,20 @@ Ende:
 
         On Error GoTo Ende
 
-        Dim v1 As Double
-        Dim v2 As Double
-        Dim v3 As Double
-        Dim v4 As Double
+        Dim eBreiteRad As Double
+        Dim fBreiteRad As Double
         Dim RH As Double
         Dim DeltaL As Single
         Dim erg As Double
         Dim test As Double
 
-        v1 = eLaenge
-        v2 = eBreite * PI / 180
-        v3 = fLaenge
-        v4 = fBreite * PI / 180
+        eBreiteRad = eBreite * PI / 180
+        fBreiteRad = fBreite * PI / 180
 
-        test = Math.Cos(v2) * Math.Sin(v4) - Math.Cos((v1 - v3) * PI / 180) * Math.Cos(v4) * Math.Sin(v2)
+        test = Math.Cos(eBreiteRad) * Math.Sin(fBreiteRad) - Math.Cos((eLaenge - fLaenge) * PI / 180) * Math.Cos(fBreiteRad) * Math.Sin(eBreiteRad)
         ' RH is the cosine of the central angle, so Sqrt(1 - RH*RH) is its sine and test divided
         ' by that sine is the cosine of the bearing.
-        RH = Math.Cos((v1 - v3) * PI / 180) * Math.Cos(v2) * Math.Cos(v4) + Math.Sin(v2) * Math.Sin(v4)
+        RH = Math.Cos((eLaenge - fLaenge) * PI / 180) * Math.Cos(eBreiteRad) * Math.Cos(fBreiteRad) + Math.Sin(eBreiteRad) * Math.Sin(fBreiteRad)
 
         ' Identical points give RH = 1 and a zero divisor; the clamp keeps the division finite.
         If RH = 1 Then RH = 0.999999
@@ -233,7 +219,7 @@ Ende:
 
         ' Acos only yields 0..180. The sign of the longitude difference decides east (keep the
         ' angle) or west (360 - angle).
-        DeltaL = DeltaLaenge(v1, v3)
+        DeltaL = DeltaLaenge(eLaenge, fLaenge)
 
         If DeltaL > 0 And DeltaL <= 360 Then erg = CDbl(Format(RHin, "0.0"))
         If DeltaL <= 0 Then
@@ -277,17 +263,8 @@ Ende:
 
         'Liefert delta Laenge von f(remd) gesehen von e(igen)
 
-        Dim eL As Double
-        Dim fL As Double
-        Dim eS As Integer
-        Dim fS As Integer
         Dim dL As Double
         Dim Temp As Double
-
-        eL = eigeneLaenge
-        fL = fremdeLaenge
-        eS = Math.Sign(eL)
-        fS = Math.Sign(fL)
 
         dL = fremdeLaenge - eigeneLaenge
 
@@ -319,10 +296,10 @@ Ende:
     ''' </summary>
     Public Function BenutzerName() As String
 
-        Dim Me_ As WindowsPrincipal = New WindowsPrincipal _
+        Dim Benutzer As WindowsPrincipal = New WindowsPrincipal _
                                             (WindowsIdentity.GetCurrent())
 
-        With Me_
+        With Benutzer
             Dim sName As String = .Identity.Name
 
             BenutzerName = sName.Substring(sName.IndexOf("\") + 1)
