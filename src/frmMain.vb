@@ -94,9 +94,6 @@ Public Class frmMain
         End If
         Exit Sub
 MyError:
-        Dim lErrCode As Integer
-
-        lErrCode = Err.Number
         ' Error 53 is VB's "file not found" and 13 an offset that is no number. With no usable
         ' beacon.ini, the main window is minimized and the settings form opens for the call sign.
         ' Any other error ends Load silently and leaves the labels as the designer set them.
@@ -112,7 +109,6 @@ MyError:
         Dim nZehner, nRaster As Integer
         Dim sZehner, sRaster As String
         Dim dtnow As Date
-        Dim Raster As String
 
         ' Parses the "HH:mm:ss" text that Timer1_Tick has just written, so modBeacon must run
         ' after lblUTC is set.
@@ -140,9 +136,8 @@ MyError:
         ' Writing lblRaster raises lblRaster_TextChanged only when the text differs, that is once
         ' per 10-second slot. That handler draws the "All" view.
         lblRaster.Text = sRaster
-        Raster = sRaster
 
-        Select Case Raster
+        Select Case sRaster
             Case "0:00"
                 m0_0()
             Case "0:10"
@@ -215,9 +210,9 @@ MyError:
     ''' all three.
     ''' </summary>
     Private Sub m0_0()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             ' The case strings must match the cbFrequency items exactly, including the comma. Text
             ' that matches none of them leaves the map and the station unchanged.
             Case "14,100 kHz" ' Rot
@@ -246,9 +241,9 @@ MyError:
         End Select
     End Sub
     Private Sub m0_10()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblVE8AT.Visible = True
@@ -272,9 +267,9 @@ MyError:
         End Select
     End Sub
     Private Sub m0_20()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblW6WX.Visible = True
@@ -298,9 +293,9 @@ MyError:
         End Select
     End Sub
     Private Sub m0_30()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblKH6WO.Visible = True
@@ -324,9 +319,9 @@ MyError:
         End Select
     End Sub
     Private Sub m0_40()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblZL6B.Visible = True
@@ -350,9 +345,9 @@ MyError:
         End Select
     End Sub
     Private Sub m0_50()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblVK6RBP.Visible = True
@@ -376,9 +371,9 @@ MyError:
         End Select
     End Sub
     Private Sub m1_0()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblJA2IGY.Visible = True
@@ -402,9 +397,9 @@ MyError:
         End Select
     End Sub
     Private Sub m1_10()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblRR9O.Visible = True
@@ -428,9 +423,9 @@ MyError:
         End Select
     End Sub
     Private Sub m1_20()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblVR2B.Visible = True
@@ -454,9 +449,9 @@ MyError:
         End Select
     End Sub
     Private Sub m1_30()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lbl4S7B.Visible = True
@@ -480,9 +475,9 @@ MyError:
         End Select
     End Sub
     Private Sub m1_40()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblZS6DN.Visible = True
@@ -506,9 +501,9 @@ MyError:
         End Select
     End Sub
     Private Sub m1_50()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lbl5Z4B.Visible = True
@@ -532,9 +527,9 @@ MyError:
         End Select
     End Sub
     Private Sub m2_0()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lbl4X6TU.Visible = True
@@ -558,9 +553,9 @@ MyError:
         End Select
     End Sub
     Private Sub m2_10()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblOH2B.Visible = True
@@ -584,9 +579,9 @@ MyError:
         End Select
     End Sub
     Private Sub m2_20()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblCS3B.Visible = True
@@ -610,9 +605,9 @@ MyError:
         End Select
     End Sub
     Private Sub m2_30()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblLU4AA.Visible = True
@@ -636,9 +631,9 @@ MyError:
         End Select
     End Sub
     Private Sub m2_40()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblOA4B.Visible = True
@@ -662,9 +657,9 @@ MyError:
         End Select
     End Sub
     Private Sub m2_50()
-        Dim Raster As String
-        Raster = cbFrequency.Text
-        Select Case Raster
+        Dim Frequency As String
+        Frequency = cbFrequency.Text
+        Select Case Frequency
             Case "14,100 kHz" ' Rot
                 mShape()
                 lblYV5B.Visible = True
