@@ -107,12 +107,9 @@ Ende:
         On Error GoTo Ende
 
         Dim KeyChar As String
-        Dim ASCIIWert As Integer
         Dim Buchstabe As String
 
         KeyChar = e.KeyChar
-
-        ASCIIWert = Asc(KeyChar)    'ASCII-Wert ermitteln
 
         ' The first pass admits only backspace, digits and A-X in either case.
         If Not (Asc(KeyChar) = 8) Then
